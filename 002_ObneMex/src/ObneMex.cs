@@ -1,0 +1,60 @@
+namespace ObneMex
+{
+    using System;
+    using System.Collections;
+    using System.Runtime.CompilerServices;
+    using System.Runtime.InteropServices;
+    using System.Runtime.InteropServices.ComTypes;
+
+    [TypeLibType(TypeLibTypeFlags.FHidden), ClassInterface(ClassInterfaceType.None)]
+    public sealed class _CSAPTableFactoryEvents_SinkHelper : _CSAPTableFactoryEvents
+    {
+        /// <summary>
+        /// Starts at 0 and holds the cookie the connection point returns for this sink.
+        /// </summary>
+        public int m_dwCookie;
+
+        internal _CSAPTableFactoryEvents_SinkHelper()
+        {
+            this.m_dwCookie = 0;
+        }
+    }
+
+    internal sealed partial class _CSAPTableFactoryEvents_EventProvider : _CSAPTableFactoryEvents_Event, IDisposable
+    {
+        private IConnectionPointContainer m_ConnectionPointContainer;
+        private ArrayList m_aEventSinkHelpers;
+        private IConnectionPoint m_ConnectionPoint;
+
+        /// <summary>
+        /// Resolves the connection point for the event interface and starts an empty sink list;
+        /// this has to run before any sink is added or looked up.
+        /// </summary>
+        private void Init()
+        {
+            IConnectionPoint point;
+            Guid gUID = new Guid(new byte[] { 
+                0x10, 0x85, 210, 0x87, 0x43, 0x6b, 0x1c, 0x10, 0x92, 0xce, 0x10, 0, 90, 0xf5, 0xdf, 0x4d
+             });
+            this.m_ConnectionPointContainer.FindConnectionPoint(ref gUID, out point);
+            this.m_ConnectionPoint = point;
+            this.m_aEventSinkHelpers = new ArrayList();
+        }
+
+        /// <summary>
+        /// Only casts the source, so a source without IConnectionPointContainer throws
+        /// InvalidCastException here, and Init does not run yet.
+        /// </summary>
+        public _CSAPTableFactoryEvents_EventProvider(object objSource)
+        {
+            this.m_ConnectionPointContainer = (IConnectionPointContainer) objSource;
+        }
+
+        public void Dispose()
+        {
+            this.Finalize();
+            // Stops the finalizer from running the same cleanup a second time.
+            GC.SuppressFinalize(this);
+        }
+    }
+}
