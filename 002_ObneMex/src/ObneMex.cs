@@ -6,6 +6,19 @@ namespace ObneMex
     using System.Runtime.InteropServices;
     using System.Runtime.InteropServices.ComTypes;
 
+    /// <summary>
+    /// The control's event interface; no caller handles an event, so it declares no members.
+    /// </summary>
+    [ComImport, Guid("87D28510-6B43-101C-92CE-10005AF5DF4D"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable)]
+    public interface _CSAPTableFactoryEvents
+    {
+    }
+
+    [ComVisible(false), ComEventInterface(typeof(_CSAPTableFactoryEvents), typeof(_CSAPTableFactoryEvents_EventProvider)), TypeLibType(TypeLibTypeFlags.FHidden)]
+    public interface _CSAPTableFactoryEvents_Event
+    {
+    }
+
     [TypeLibType(TypeLibTypeFlags.FHidden), ClassInterface(ClassInterfaceType.None)]
     public sealed class _CSAPTableFactoryEvents_SinkHelper : _CSAPTableFactoryEvents
     {
@@ -55,6 +68,23 @@ namespace ObneMex
             this.Finalize();
             // Stops the finalizer from running the same cleanup a second time.
             GC.SuppressFinalize(this);
+        }
+
+        /// <summary>
+        /// Unadvises every sink from the connection point; nothing is held before Init has run.
+        /// </summary>
+        public void Finalize()
+        {
+            if (this.m_ConnectionPoint == null)
+            {
+                return;
+            }
+            foreach (_CSAPTableFactoryEvents_SinkHelper sink in this.m_aEventSinkHelpers)
+            {
+                this.m_ConnectionPoint.Unadvise(sink.m_dwCookie);
+            }
+            Marshal.ReleaseComObject(this.m_ConnectionPoint);
+            this.m_ConnectionPoint = null;
         }
     }
 }
