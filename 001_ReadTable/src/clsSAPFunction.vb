@@ -9,7 +9,7 @@ Public Class clsSAPFunction
         ' column, then one row in g_TableColumns for every column of every table parameter.
         Dim sapFunctions As New SAPFunctionsOCX.SAPFunctions
         Dim myFunction As Object
-        Dim type As SAPFunctionsOCX.CRFCType
+        Dim type As ObneMex.CRFCType
         Dim iPosition As Integer
         Dim value As String
 
@@ -124,7 +124,7 @@ Public Class clsSAPFunction
     ''' </summary>
     Public Sub WriteVariableConfig(ByVal VarType As String, ByVal FunctionName As String, ByVal Variables As Object, ByVal counter As Integer, ByVal StartPosition As Integer)
 
-        Dim type As SAPFunctionsOCX.CRFCType
+        Dim type As ObneMex.CRFCType
         Dim value As String
 
         With Variables
@@ -171,14 +171,14 @@ Public Class clsSAPFunction
     ''' exactly columncount rows, which is the amount the caller adds.
     ''' </summary>
     Public Sub WriteVariableConfig2(ByVal VarType As String, ByVal FunctionName As String, ByVal Variables As Object, ByVal counter As Integer)
-        Dim type As SAPFunctionsOCX.CRFCType
+        Dim type As ObneMex.CRFCType
         Dim value As String
         Dim vPos As Integer = 1
 
         With Variables
             For i As Integer = 1 To Variables.columncount
 
-                type = CType(.ColumnSAPType(i), SAPFunctionsOCX.CRFCType)
+                type = CType(.ColumnSAPType(i), ObneMex.CRFCType)
                 value = Replace(type.ToString, "RfcType", "")
 
                 g_Variables(counter, 0) = FunctionName
