@@ -83,8 +83,6 @@ namespace ObneMex
             {
                 this.m_ConnectionPoint.Unadvise(sink.m_dwCookie);
             }
-            Marshal.ReleaseComObject(this.m_ConnectionPoint);
-            this.m_ConnectionPoint = null;
         }
     }
 }
