@@ -67,7 +67,7 @@ namespace SAPFunctionsOCX
         }
     }
 
-    public class Parameters : IEnumerable
+    public class Parameters
     {
         private readonly List<Parameter> items = new List<Parameter>();
 
@@ -80,11 +80,6 @@ namespace SAPFunctionsOCX
         public Parameter this[int index]
         {
             get { return items[index - 1]; }
-        }
-
-        public IEnumerator GetEnumerator()
-        {
-            return items.GetEnumerator();
         }
 
         internal void Add(Parameter parameter)

@@ -38,7 +38,7 @@ namespace SAPFunctionsOCX
             foreach (string line in lines.Take(blank))
             {
                 string[] f = line.Split('\t');
-                columns.Add(new Column(f[0], f[1], int.Parse(f[2]), int.Parse(f[3]), f[4]) { Index = columns.Count + 1 });
+                columns.Add(new Column(f[0], f[1], int.Parse(f[2]), int.Parse(f[3]), f[4]) { Index = columns.Count + 1, Offset = columns.Sum(c => c.IntLength) });
             }
             Table table = new Table(name, columns);
             foreach (string line in lines.Skip(blank + 1).Where(l => l != ""))
