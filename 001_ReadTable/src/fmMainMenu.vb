@@ -24,6 +24,10 @@ Public Class fmMainMenu
 
     Private Sub bDisplay_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bDisplay.Click
         Dim MaxRow As Integer = CInt(Val(tbMaxRow.Text))
+        If MaxRow < 1 Then
+            MsgBox("Max. Rows should be a number from 1.", MsgBoxStyle.Information, "Information")
+            Exit Sub
+        End If
         Dim Fields(1000, 7) As String
         Dim FieldCount(0 To 1) As Integer
         Dim Data(MaxRow) As String
@@ -53,6 +57,7 @@ Public Class fmMainMenu
         g_IsRun = False
 
         g_util.SetGridForDefaultFormat2(sTablename, dgvData)
+        g_util.AutoSizeColumns(dgvData, cbAutoSize.Checked)
         g_util.InfoGrid(dgvData, SL1, SL2)
     End Sub
 
@@ -76,6 +81,10 @@ Public Class fmMainMenu
 
     Private Sub bFunction_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bFunction.Click
         Dim MaxRow As Integer = CInt(Val(tbMaxRow.Text))
+        If MaxRow < 1 Then
+            MsgBox("Max. Rows should be a number from 1.", MsgBoxStyle.Information, "Information")
+            Exit Sub
+        End If
         Dim i As Integer
 
         ' Room for MaxRow picks, each a function name and its description.
@@ -93,6 +102,7 @@ Public Class fmMainMenu
             End If
         Next
         g_IsRun = False
+        g_util.AutoSizeColumns(dgvData, cbAutoSize.Checked)
         g_util.InfoGrid(dgvData, SL1, SL2)
     End Sub
 

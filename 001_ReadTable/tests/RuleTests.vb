@@ -83,6 +83,22 @@ Public Class RuleTests
     End Sub
 
     <Fact>
+    Public Sub EmptyMaxRowsSaysSoAndKeepsTheGrid()
+        OnUiThread(Sub(fm)
+                       Dim told As Boolean = False
+                       Display(fm, "", 2)
+                       fm.tbMaxRow.Text = ""
+                       Answer("Information", Sub(f)
+                                                 told = True
+                                                 f.Close()
+                                             End Sub)
+                       fm.bDisplay.PerformClick()
+                       Assert.True(told)
+                       Assert.Equal(2, fm.dgvData.Rows.Count)
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub FunctionPatternWithoutMatchSaysSo()
         OnUiThread(Sub(fm)
                        Dim told As Boolean = False
