@@ -22,12 +22,19 @@ Public Class fmMainMenu
         End If
     End Sub
 
-    Private Sub bDisplay_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bDisplay.Click
-        Dim MaxRow As Integer = CInt(Val(tbMaxRow.Text))
-        If MaxRow < 1 Then
+    ''' <summary>
+    ''' The Max. Rows box as a number. Below 1, it tells the user that it should be a number from 1.
+    ''' </summary>
+    Private Function ReadMaxRow() As Integer
+        ReadMaxRow = CInt(Val(tbMaxRow.Text))
+        If ReadMaxRow < 1 Then
             MsgBox("Max. Rows should be a number from 1.", MsgBoxStyle.Information, "Information")
-            Exit Sub
         End If
+    End Function
+
+    Private Sub bDisplay_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bDisplay.Click
+        Dim MaxRow As Integer = ReadMaxRow()
+        If MaxRow < 1 Then Exit Sub
         Dim Fields(1000, 7) As String
         Dim FieldCount(0 To 1) As Integer
         Dim Data(MaxRow) As String
@@ -80,11 +87,8 @@ Public Class fmMainMenu
     End Sub
 
     Private Sub bFunction_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bFunction.Click
-        Dim MaxRow As Integer = CInt(Val(tbMaxRow.Text))
-        If MaxRow < 1 Then
-            MsgBox("Max. Rows should be a number from 1.", MsgBoxStyle.Information, "Information")
-            Exit Sub
-        End If
+        Dim MaxRow As Integer = ReadMaxRow()
+        If MaxRow < 1 Then Exit Sub
         Dim i As Integer
 
         ' Room for MaxRow picks, each a function name and its description.
