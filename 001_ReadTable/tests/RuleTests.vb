@@ -69,15 +69,9 @@ Public Class RuleTests
     <Fact>
     Public Sub UnknownTableShowsTheSystemsException()
         OnUiThread(Sub(fm)
-                       Dim warned As Boolean = False
                        LogOn(fm)
                        fm.tbTable.Text = "ZNOTHERE"
-                       Answer("Warning", Sub(f)
-                                             warned = True
-                                             f.Close()
-                                         End Sub)
-                       fm.bDisplay.PerformClick()
-                       Assert.True(warned)
+                       Assert.True(ShowsMessage("Warning", fm.bDisplay))
                        Assert.Equal(0, fm.dgvData.Columns.Count)
                    End Sub)
     End Sub
@@ -85,15 +79,9 @@ Public Class RuleTests
     <Fact>
     Public Sub EmptyMaxRowsSaysSoAndKeepsTheGrid()
         OnUiThread(Sub(fm)
-                       Dim told As Boolean = False
                        Display(fm, "", 2)
                        fm.tbMaxRow.Text = ""
-                       Answer("Information", Sub(f)
-                                                 told = True
-                                                 f.Close()
-                                             End Sub)
-                       fm.bDisplay.PerformClick()
-                       Assert.True(told)
+                       Assert.True(ShowsMessage("Information", fm.bDisplay))
                        Assert.Equal(2, fm.dgvData.Rows.Count)
                    End Sub)
     End Sub
@@ -101,15 +89,9 @@ Public Class RuleTests
     <Fact>
     Public Sub FunctionPatternWithoutMatchSaysSo()
         OnUiThread(Sub(fm)
-                       Dim told As Boolean = False
                        LogOn(fm)
                        fm.tbFunction.Text = "Y*"
-                       Answer("Information", Sub(f)
-                                                 told = True
-                                                 f.Close()
-                                             End Sub)
-                       fm.bFunction.PerformClick()
-                       Assert.True(told)
+                       Assert.True(ShowsMessage("Information", fm.bFunction))
                        Assert.Equal(0, fm.dgvData.Rows.Count)
                    End Sub)
     End Sub

@@ -56,6 +56,17 @@ Public MustInherit Class UiTest
         timer.Start()
     End Sub
 
+    ''' <summary>Clicks the button and tells whether a message box with this title showed; it is closed.</summary>
+    Protected Shared Function ShowsMessage(ByVal title As String, ByVal button As Button) As Boolean
+        Dim shown As Boolean = False
+        Answer(title, Sub(f)
+                          shown = True
+                          f.Close()
+                      End Sub)
+        button.PerformClick()
+        Return shown
+    End Function
+
     Protected Shared Sub LogOn(ByVal fm As fmMainMenu)
         g_Conn.User = "DEVELOPER"
         g_Conn.Password = "secret"
