@@ -206,7 +206,7 @@ Public Class clsSAPFunction
                 End If
 
                 g_Variables(counter, 16) = "22"
-                g_Variables(counter, 17) = CStr(10)
+                g_Variables(counter, 17) = CStr(150)
                 g_Variables(counter, 18) = CStr(vPos * 22)
                 g_Variables(counter, 19) = CStr(True)
 
@@ -412,10 +412,9 @@ Public Class clsSAPFunction
             ' Only one data row is requested because this method reads the FIELDS table, which
             ' describes the columns.
             mFunction.Item("ROWCOUNT").value = 1
+            ' A failed call leaves no FIELDS to read; the table read that follows reports its exception.
             If mFunction.Call() = False Then
-            End If
-
-            If tabFields.RowCount > 0 Then
+            ElseIf tabFields.RowCount > 0 Then
                 fmMainMenu.PB1.Visible = True
                 fmMainMenu.PB1.Minimum = 0
                 fmMainMenu.PB1.Maximum = tabFields.RowCount - 1

@@ -211,29 +211,32 @@ Public Class clsUtilities
         If sfDialog.ShowDialog() = DialogResult.OK Then
             ' CreateText replaces an existing file. A grid with no rows leaves an empty file.
             theStreamWriter = File.CreateText(sfDialog.FileName)
-            If dbGrid1.Rows.Count > 0 Then
-                fmMainMenu.PB1.Visible = True
-                fmMainMenu.PB1.Minimum = 0
-                ' The maximum is Count - 1 because the value runs from 0 to Count - 1, which keeps
-                ' it inside the range.
-                fmMainMenu.PB1.Maximum = dbGrid1.Rows.Count - 1
-                For Counter = 0 To dbGrid1.Rows.Count - 1
-                    fmMainMenu.PB1.Value = Counter
-                    theRow = ""
-                    For Counter2 = 0 To dbGrid1.Columns.Count - 1
-                        ' The first cell starts the line, so no separator comes before it. No
-                        ' header line is written.
-                        If Counter2 = 0 Then
-                            theRow = dbGrid1.Rows(Counter).Cells(Counter2).Value
-                        Else
-                            theRow = theRow & Separator & dbGrid1.Rows(Counter).Cells(Counter2).Value
-                        End If
+            Try
+                If dbGrid1.Rows.Count > 0 Then
+                    fmMainMenu.PB1.Visible = True
+                    fmMainMenu.PB1.Minimum = 0
+                    ' The maximum is Count - 1 because the value runs from 0 to Count - 1, which keeps
+                    ' it inside the range.
+                    fmMainMenu.PB1.Maximum = dbGrid1.Rows.Count - 1
+                    For Counter = 0 To dbGrid1.Rows.Count - 1
+                        fmMainMenu.PB1.Value = Counter
+                        theRow = ""
+                        For Counter2 = 0 To dbGrid1.Columns.Count - 1
+                            ' The first cell starts the line, so no separator comes before it. No
+                            ' header line is written.
+                            If Counter2 = 0 Then
+                                theRow = "" & dbGrid1.Rows(Counter).Cells(Counter2).Value
+                            Else
+                                theRow = theRow & Separator & dbGrid1.Rows(Counter).Cells(Counter2).Value
+                            End If
+                        Next
+                        theStreamWriter.WriteLine(theRow)
                     Next
-                    theStreamWriter.WriteLine(theRow)
-                Next
-                fmMainMenu.PB1.Visible = False
-            End If
-            theStreamWriter.Close()
+                    fmMainMenu.PB1.Visible = False
+                End If
+            Finally
+                theStreamWriter.Close()
+            End Try
         End If
     End Sub
 
@@ -242,25 +245,28 @@ Public Class clsUtilities
         Dim Counter2 As Integer
         Dim theRow As String
         Dim theStreamWriter As StreamWriter = File.CreateText(FileName)
-        If dbGrid1.Rows.Count > 0 Then
-            fmMainMenu.PB1.Visible = True
-            fmMainMenu.PB1.Minimum = 0
-            fmMainMenu.PB1.Maximum = dbGrid1.Rows.Count - 1
-            For Counter = 0 To dbGrid1.Rows.Count - 1
-                fmMainMenu.PB1.Value = Counter
-                theRow = ""
-                For Counter2 = 0 To dbGrid1.Columns.Count - 1
-                    If Counter2 = 0 Then
-                        theRow = dbGrid1.Rows(Counter).Cells(Counter2).Value
-                    Else
-                        theRow = theRow & Separator & dbGrid1.Rows(Counter).Cells(Counter2).Value
-                    End If
+        Try
+            If dbGrid1.Rows.Count > 0 Then
+                fmMainMenu.PB1.Visible = True
+                fmMainMenu.PB1.Minimum = 0
+                fmMainMenu.PB1.Maximum = dbGrid1.Rows.Count - 1
+                For Counter = 0 To dbGrid1.Rows.Count - 1
+                    fmMainMenu.PB1.Value = Counter
+                    theRow = ""
+                    For Counter2 = 0 To dbGrid1.Columns.Count - 1
+                        If Counter2 = 0 Then
+                            theRow = "" & dbGrid1.Rows(Counter).Cells(Counter2).Value
+                        Else
+                            theRow = theRow & Separator & dbGrid1.Rows(Counter).Cells(Counter2).Value
+                        End If
+                    Next
+                    theStreamWriter.WriteLine(theRow)
                 Next
-                theStreamWriter.WriteLine(theRow)
-            Next
-            fmMainMenu.PB1.Visible = False
-        End If
-        theStreamWriter.Close()
+                fmMainMenu.PB1.Visible = False
+            End If
+        Finally
+            theStreamWriter.Close()
+        End Try
     End Sub
 
     Public Sub ExportCheckListBoxToText(ByVal clb As CheckedListBox, ByVal Separator As String, ByVal sfDialog As SaveFileDialog)
@@ -515,7 +521,7 @@ Public Class clsUtilities
                                 ' Only visible columns are searched. Cells shorter than Word are
                                 ' skipped before CompareWord is called. arrayStr marks with "X"
                                 ' each row that has had a match, and it is indexed by row number.
-                                If Word <> "" And dbGrid.Rows(rCounter).Cells(cCounter).Value <> "" And Len(dbGrid.Rows(rCounter).Cells(cCounter).Value) >= Len(Word) And CompareWord(CStr(dbGrid.Rows(rCounter).Cells(cCounter).Value), Word, MatchCase) Then
+                                If Word <> "" And CStr(dbGrid.Rows(rCounter).Cells(cCounter).Value) <> "" And Len(CStr(dbGrid.Rows(rCounter).Cells(cCounter).Value)) >= Len(Word) And CompareWord(CStr(dbGrid.Rows(rCounter).Cells(cCounter).Value), Word, MatchCase) Then
                                     If arrayStr(rCounter) <> "X" Then
                                         dbGrid.Rows(rCounter).Cells(cCounter).Style.ForeColor = Color.Blue
                                         arrayStr(rCounter) = "X"
@@ -577,9 +583,9 @@ Public Class clsUtilities
                     gridCell.Style.ForeColor = Color.Black
                 End If
             Next
-            ' With a non-empty Word only rows holding a match stay visible. An empty Word shows
-            ' every row and clears the colours.
-            If Word <> "" And arrayStr(gridRow.Index) <> "X" Then
+            ' With a non-empty Word only rows holding a match stay visible; the new row, which
+            ' can't be hidden, stays too. An empty Word shows every row and clears the colours.
+            If Word <> "" And arrayStr(gridRow.Index) <> "X" And Not gridRow.IsNewRow Then
                 gridRow.Visible = False
             Else
                 gridRow.Visible = True
@@ -619,7 +625,7 @@ Public Class clsUtilities
         For Counter = 0 To dbGrid.Rows.Count - 1
             ' Joins the first column of every row, each followed by ";". Rows "A" and "B" give
             ' "A;B;", and an empty grid gives "".
-            hasil = hasil + dbGrid.Rows(Counter).Cells(0).Value & ";"
+            hasil = hasil & dbGrid.Rows(Counter).Cells(0).Value & ";"
         Next
         Return hasil
     End Function

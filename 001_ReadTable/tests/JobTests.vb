@@ -80,6 +80,12 @@ Public Class JobTests
                        Assert.Equal({"4000" & vbTab & "Maple Leaf Parts" & vbTab & "Toronto" & vbTab & "CAD" & vbTab & "20120920",
                                      "5000" & vbTab & "Pacific Textiles" & vbTab & "Osaka" & vbTab & "JPY" & vbTab & "20180411"},
                                     File.ReadAllLines(target))
+
+                       File.Delete(target)
+                       fm.dgvData.Rows(0).Cells(0).Value = DBNull.Value
+                       Answer("Save As", Sub(f) f.AcceptButton.PerformClick())
+                       fm.bExport.PerformClick()
+                       Assert.StartsWith(vbTab & "Maple Leaf Parts", File.ReadAllLines(target)(0))
                    End Sub)
     End Sub
 
@@ -112,6 +118,7 @@ Public Class JobTests
                        Assert.Equal("Import Structure", g_Variables(0, 1))
                        Assert.Equal("BUKRS", g_Variables(0, 3))
                        Assert.Equal("ERDAT (Type : Date > Max. Length : 8 > Decimal : 0 )", g_Variables(4, 4))
+                       Assert.Equal("150", g_Variables(4, 17))
                        Assert.Equal("Import", g_Variables(5, 1))
                        Assert.Equal("I_TESTRUN", g_Variables(5, 3))
                        Assert.Equal("Char", g_Variables(5, 6))

@@ -14,6 +14,21 @@ Public Class RuleTests
     End Sub
 
     <Fact>
+    Public Sub FindAndCollectTakeNumbersAndPassTheNewRow()
+        OnUiThread(Sub(fm)
+                       Dim grid As DataGridView = TestGrid("Company Code")
+                       fm.Controls.Add(grid)
+                       grid.Rows.Add(New Object() {1000})
+                       grid.Rows.Add(New Object() {2000})
+                       g_util.FindDataDBGrid2("2000", grid, False)
+                       Assert.Equal("2000,", VisibleCells(grid, 0))
+                       g_util.FindDataDBGrid("1000", grid, False)
+                       Assert.Equal("1000,", VisibleCells(grid, 0))
+                       Assert.Equal("1000;2000;;", g_util.CollectDBGrid(grid))
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub DefaultFormatFollowsTheHeaderText()
         OnUiThread(Sub(fm)
                        Dim grid As DataGridView = TestGrid("Company Code", "Posting Date", "Entry Time", "Amount", "Date of Amount", "Doc NO", "Document no", "balance")
