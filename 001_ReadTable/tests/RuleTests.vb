@@ -29,6 +29,14 @@ Public Class RuleTests
     End Sub
 
     <Fact>
+    Public Sub InteropTellsEventsAndInterfacesApart()
+        Dim flags = [Enum].GetValues(GetType(ObneMex.CSAPTableFactoryEvents)).Cast(Of Integer)().ToArray()
+        Assert.Equal(flags.Length, flags.Distinct().Count())
+        Assert.Equal(GetType(ObneMex._CSAPTaFacStructure).GUID, GetType(ObneMex.Structure).GUID)
+        Assert.True(GetType(ObneMex.Table).IsImport)
+    End Sub
+
+    <Fact>
     Public Sub DefaultFormatFollowsTheHeaderText()
         OnUiThread(Sub(fm)
                        Dim grid As DataGridView = TestGrid("Company Code", "Posting Date", "Entry Time", "Amount", "Date of Amount", "Doc NO", "Document no", "balance")

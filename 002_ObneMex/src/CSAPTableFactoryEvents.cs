@@ -14,8 +14,8 @@ namespace ObneMex
         /// Flags are combined bitwise, and 0 leaves every event off.
         /// </summary>
         ttaDisableAllTableEvents = 0,
-        ttaEnableOnColumnInsert = 0x10,
-        ttaEnableOnColumnRemove = 0x20,
+        ttaEnableOnColumnInsert = 0x40,
+        ttaEnableOnColumnRemove = 0x80,
         ttaEnableOnError = 0x4000,
         ttaEnableOnRowInsert = 0x10,
         ttaEnableOnRowRemove = 0x20,

@@ -9,7 +9,7 @@ namespace ObneMex
     /// CoClass ties this interface to StructureClass, so `new Structure()` in C# creates the
     /// StructureClass COM object.
     /// </summary>
-    [ComImport, Guid("A7E372A9-CCF8-11CE-A69B-0000E8A49FA0"), CoClass(typeof(StructureClass)), TypeLibType(TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
+    [ComImport, Guid("87D2853F-6B43-101C-92CE-10005AF5DF4D"), CoClass(typeof(StructureClass)), TypeLibType(TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface Structure : _CSAPTaFacStructure
     {
     }
@@ -18,7 +18,7 @@ namespace ObneMex
     /// CoClass ties this interface to TableClass, so `new Table()` creates a TableClass;
     /// DefaultMember names "Table" as the default member.
     /// </summary>
-    [DefaultMember("Table"), CoClass(typeof(TableClass)), ComVisible(false), Guid("C4EE5DC2-6C14-101C-92CE-10005AF5DF4D"), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
+    [ComImport, DefaultMember("Table"), CoClass(typeof(TableClass)), ComVisible(false), Guid("C4EE5DC2-6C14-101C-92CE-10005AF5DF4D"), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface Table : _CSAPTaFacTable
     {
     }
