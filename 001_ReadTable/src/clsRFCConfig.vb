@@ -35,9 +35,7 @@ Public Class clsRFCConfig
 
     Public Sub SetAttributesFromFile(ByVal FunctionName As String, ByVal FunctionID As Integer)
         Dim j As Integer
-        Dim FindFunction, First As Boolean
         Dim strReader As StreamReader
-        FindFunction = False
 
         ' ReDim without Preserve clears the previous function's attributes. Row 0 holds at most
         ' six non-empty lines, and a seventh raises IndexOutOfRangeException.

@@ -327,9 +327,8 @@ Public Class clsSAPFunction
     Public Sub GetDataTable(ByVal Data() As String, ByVal Query As String, ByVal Tablename As String, ByVal MaxRow As Integer, ByVal RowCount() As Integer)
 
         Dim sapFunctions As New SAPFunctionsOCX.SAPFunctions
-        Dim dgvData As New DataGridView
         Dim mFunction As SAPFunctionsOCX.Function
-        Dim tabOption, tabFields, tabData As ObneMex.Table
+        Dim tabOption, tabData As ObneMex.Table
         Dim i As Integer
 
         ' Puts the cached password back when the connection has lost it, so Logon can run without
@@ -342,7 +341,6 @@ Public Class clsSAPFunction
             mFunction = sapFunctions.Add(g_RFC_READ_TABLE)
 
             tabOption = mFunction.Tables.Item("OPTIONS")
-            tabFields = mFunction.Tables.Item("FIELDS")
             tabData = mFunction.Tables.Item("DATA")
 
             tabOption.AppendRow()

@@ -484,7 +484,6 @@ Public Class clsUtilities
         Dim getError As Exception
         Dim getError2 As Exception
         Dim getError3 As Exception
-        Dim warnaBG As Color
         Dim arrayStr(dbGrid.Rows.Count) As String
         Dim conExec As Boolean = False
 
@@ -556,7 +555,6 @@ Public Class clsUtilities
         Dim gridRow As DataGridViewRow
         Dim gridCell As DataGridViewCell
         Dim getError As Exception
-        Dim warnaBG As Color
         Dim arrayStr(dbGrid.Rows.Count) As String
 
         dbGrid.Visible = False
