@@ -386,7 +386,7 @@ Public Class clsSAPFunction
 
         Dim sapFunctions As New SAPFunctionsOCX.SAPFunctions
         Dim mFunction As SAPFunctionsOCX.Function
-        Dim tabFields, tabData As ObneMex.Table
+        Dim tabFields, tabOption As ObneMex.Table
         Dim i As Integer
 
         If g_Password <> "" And g_Conn.Password = "" Then g_Conn.Password = g_Password
@@ -395,13 +395,13 @@ Public Class clsSAPFunction
             sapFunctions.Connection = g_Conn
             mFunction = sapFunctions.Add(g_RFC_READ_TABLE)
 
-            tabData = mFunction.Tables.Item("OPTIONS")
+            tabOption = mFunction.Tables.Item("OPTIONS")
             tabFields = mFunction.Tables.Item("FIELDS")
 
             ' With an empty query, no OPTIONS row is added and the table is read without a filter.
             If Query <> "" Then
-                tabData.AppendRow()
-                tabData.Rows(1)("TEXT") = Query
+                tabOption.AppendRow()
+                tabOption.Rows(1)("TEXT") = Query
             End If
 
             mFunction.Item("QUERY_TABLE").value = Tablename
