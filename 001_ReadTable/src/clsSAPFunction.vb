@@ -143,11 +143,11 @@ Public Class clsSAPFunction
             g_Variables(counter, 7) = .Length.ToString
             g_Variables(counter, 8) = .Decimals.ToString
             g_Variables(counter, 9) = .Name.ToString
-            g_Variables(counter, 10) = CStr(True)
+            g_Variables(counter, 10) = "True"
             g_Variables(counter, 11) = "22"
-            g_Variables(counter, 12) = CStr(10)
+            g_Variables(counter, 12) = "10"
             g_Variables(counter, 13) = CStr(StartPosition * 22)
-            g_Variables(counter, 14) = CStr(True)
+            g_Variables(counter, 14) = "True"
 
             ' Length 9 gives 126, but length 10 gives only 60.
             If Integer.Parse(g_Variables(counter, 7)) < 10 Then
@@ -157,10 +157,10 @@ Public Class clsSAPFunction
             End If
 
             g_Variables(counter, 16) = "22"
-            g_Variables(counter, 17) = CStr(150)
+            g_Variables(counter, 17) = "150"
             g_Variables(counter, 18) = CStr(StartPosition * 22)
-            g_Variables(counter, 19) = CStr(True)
-            g_Variables(counter, 20) = CStr(False)
+            g_Variables(counter, 19) = "True"
+            g_Variables(counter, 20) = "False"
             g_Variables(counter, 21) = .Type.ToString
         End With
 
@@ -193,11 +193,11 @@ Public Class clsSAPFunction
                 g_Variables(counter, 7) = .ColumnLength(i).ToString
                 g_Variables(counter, 8) = .ColumnDecimals(i).ToString
                 g_Variables(counter, 9) = .ColumnName(i).ToString
-                g_Variables(counter, 10) = CStr(True)
+                g_Variables(counter, 10) = "True"
                 g_Variables(counter, 11) = "22"
-                g_Variables(counter, 12) = CStr(10)
+                g_Variables(counter, 12) = "10"
                 g_Variables(counter, 13) = CStr(vPos * 22)
-                g_Variables(counter, 14) = CStr(True)
+                g_Variables(counter, 14) = "True"
 
                 If Integer.Parse(g_Variables(counter, 7)) < 10 Then
                     g_Variables(counter, 15) = CStr(Integer.Parse(g_Variables(counter, 7)) * 14)
@@ -206,11 +206,11 @@ Public Class clsSAPFunction
                 End If
 
                 g_Variables(counter, 16) = "22"
-                g_Variables(counter, 17) = CStr(150)
+                g_Variables(counter, 17) = "150"
                 g_Variables(counter, 18) = CStr(vPos * 22)
-                g_Variables(counter, 19) = CStr(True)
+                g_Variables(counter, 19) = "True"
 
-                g_Variables(counter, 20) = CStr(False)
+                g_Variables(counter, 20) = "False"
                 g_Variables(counter, 21) = .Type.ToString
 
                 vPos += 1
