@@ -33,7 +33,7 @@ namespace ObneMex
         }
     }
 
-    internal sealed partial class _CSAPTableFactoryEvents_EventProvider : _CSAPTableFactoryEvents_Event, IDisposable
+    internal sealed class _CSAPTableFactoryEvents_EventProvider : _CSAPTableFactoryEvents_Event, IDisposable
     {
         private IConnectionPointContainer m_ConnectionPointContainer;
         private ArrayList m_aEventSinkHelpers;
@@ -46,10 +46,8 @@ namespace ObneMex
         private void Init()
         {
             IConnectionPoint point;
-            Guid gUID = new Guid(new byte[] { 
-                0x10, 0x85, 210, 0x87, 0x43, 0x6b, 0x1c, 0x10, 0x92, 0xce, 0x10, 0, 90, 0xf5, 0xdf, 0x4d
-             });
-            this.m_ConnectionPointContainer.FindConnectionPoint(ref gUID, out point);
+            Guid guid = typeof(_CSAPTableFactoryEvents).GUID;
+            this.m_ConnectionPointContainer.FindConnectionPoint(ref guid, out point);
             this.m_ConnectionPoint = point;
             this.m_aEventSinkHelpers = new ArrayList();
         }
